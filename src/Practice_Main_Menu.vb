@@ -177,15 +177,7 @@ Public Class Practice_Main_Menu
         End Try
         dr.Close()
         No_of_Songs = Counter
-        ' With 0 to 9 songs the 9-slot screen opens, with 10 to 16 the 16-slot screen opens, and
-        ' with 17 or more the general screen opens.
-        If No_of_Songs <= 9 Then
-            Practice_Play_Selection_9.Show()
-        ElseIf No_of_Songs <= 16 Then
-            Practice_Play_Selection_16.Show()
-        Else
-            Practice_Play_Selection.Show()
-        End If
+        Practice_Play_Selection.Show()
 
     End Sub
 

@@ -5,31 +5,13 @@ Public Class Runtime_Play_MP3
     Dim Volume As Integer
     Dim Tab_Stop As Integer = 1
     Private Sub Play_MP3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The song count picks which selection form supplied the choice: over 16, 10 to 16, or 9
-        ' and under.
-        If Starting_Menu.No_of_Songs > 16 Then
-            Songname = Runtime_Play_Selection.Selected_Song_Title
-            If Runtime_Play_Selection.Play_mp3_Only = False Then
-                ' Driveletter is joined directly, so it must end in a separator; "E:\" gives
-                ' "E:\Work\" plus the file name.
-                Filename = Runtime_Play_Selection.Driveletter & "Work\" & Runtime_Play_Selection.Selected_Song_Filename
-            Else
-                Filename = Runtime_Play_Selection.Driveletter & "List1\" & Runtime_Play_Selection.Selected_Song_Filename
-            End If
-        ElseIf Starting_Menu.No_of_Songs > 9 Then
-            Songname = Runtime_Play_Selection_16.Selected_Song_Title
-            If Runtime_Play_Selection_16.Play_mp3_Only = False Then
-                Filename = Runtime_Play_Selection_16.Driveletter & "Work\" & Runtime_Play_Selection_16.Selected_Song_Filename
-            Else
-                Filename = Runtime_Play_Selection_16.Driveletter & "List1\" & Runtime_Play_Selection_16.Selected_Song_Filename
-            End If
+        Songname = Runtime_Play_Selection.Selected_Song_Title
+        If Runtime_Play_Selection.Play_mp3_Only = False Then
+            ' Driveletter is joined directly, so it must end in a separator; "E:\" gives
+            ' "E:\Work\" plus the file name.
+            Filename = Runtime_Play_Selection.Driveletter & "Work\" & Runtime_Play_Selection.Selected_Song_Filename
         Else
-            Songname = Runtime_Play_Selection_9.Selected_Song_Title
-            If Runtime_Play_Selection_9.Play_mp3_Only = False Then
-                Filename = Runtime_Play_Selection_9.Driveletter & "Work\" & Runtime_Play_Selection_9.Selected_Song_Filename
-            Else
-                Filename = Runtime_Play_Selection_9.Driveletter & "List1\" & Runtime_Play_Selection_9.Selected_Song_Filename
-            End If
+            Filename = Runtime_Play_Selection.Driveletter & "List1\" & Runtime_Play_Selection.Selected_Song_Filename
         End If
 
         Volume = 100

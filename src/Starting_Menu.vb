@@ -69,17 +69,8 @@ Public Class Starting_Menu
             MsgBox("Info file does not exist")
             End
         End If
-        ' 1–9 songs opens the 9 form, 10–16 the 16 form, and 17 or more the general form. For
-        ' example, 12 songs opens Runtime_Play_Selection_16.
-        If No_of_Songs <= 9 Then ' displays the correct form based upon the number of songs in the liturgy plus streaming ads
-            Runtime_Play_Selection_9.Show() ' display the single ad form
-        Else
-            If No_of_Songs <= 16 Then
-                Runtime_Play_Selection_16.Show()
-            Else
-                Runtime_Play_Selection.Show()
-            End If
-        End If
+        ' One play-selection form serves any number of songs; it hides the buttons it doesn't use.
+        Runtime_Play_Selection.Show()
         Me.Hide()
     End Sub
 
@@ -122,16 +113,8 @@ Public Class Starting_Menu
             MsgBox("Info file does not exist")
             End
         End If
-        ' Same thresholds as the Runtime button: 9, 16, then the general form.
-        If No_of_Songs <= 9 Then
-            Streamer_Play_Selection_9.Show() ' display the single ad form
-        Else
-            If No_of_Songs <= 16 Then
-                Streamer_Play_Selection_16.Show()
-            Else
-                Streamer_Play_Selection.Show()
-            End If
-        End If
+        ' The same play-selection form as the Runtime button.
+        Runtime_Play_Selection.Show()
         Me.Hide() ' hides the starting menu
     End Sub
 
@@ -215,10 +198,10 @@ Public Class Starting_Menu
                 Return False
             End If
 
-            ' Optional: ping Google DNS
+            ' Ping the update-check address, a setting (this machine, 127.0.0.1, here)
             Try
                 Using ping As New System.Net.NetworkInformation.Ping()
-                    Dim reply = ping.Send("8.8.8.8", 3000)
+                    Dim reply = ping.Send(My.Settings.Update_Check_Address, 3000)
                     If reply IsNot Nothing AndAlso reply.Status = System.Net.NetworkInformation.IPStatus.Success Then
                         Return True
                     End If

@@ -1,0 +1,3 @@
+Public Class Add_A_Member
+    Inherits System.Windows.Forms.Form
+End Class

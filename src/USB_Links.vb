@@ -1,0 +1,3 @@
+Public Class USB_Links
+    Inherits System.Windows.Forms.Form
+End Class
