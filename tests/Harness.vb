@@ -1,6 +1,7 @@
 Imports System.IO
 Imports System.Threading
 Imports Mono.Data.Sqlite
+Imports QuabeTro.My
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -77,6 +78,10 @@ Public Class Harness
 
     Private Sub Answer()
         For Each Open In Application.OpenForms.Cast(Of Form)().ToList()
+            If Open.GetType().Name = "PopupWindow" AndAlso Open.Tag Is Nothing Then
+                Open.Tag = "seen"
+                Shown.Add(Open.Text & ": " & Open.Controls(0).Text)
+            End If
             If Open.GetType().Name <> "MessageBoxForm" OrElse Not Open.Visible Then Continue For
             Dim Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
             Shown.Add(CStr(Open.GetType().GetField("msgbox_text", Flags).GetValue(Open)))
@@ -87,6 +92,14 @@ Public Class Harness
                 Open.DialogResult = If(Buttons = MessageBoxButtons.OK, DialogResult.OK, DialogResult.No)
             End If
         Next
+    End Sub
+
+    ''' <summary>Logs in through the Login form, as a user does.</summary>
+    Public Shared Sub Log_In(member As String, password As String)
+        MyProject.Forms.Login.Show()
+        MyProject.Forms.Login.TextBox1.Text = member
+        MyProject.Forms.Login.TextBox2.Text = password
+        MyProject.Forms.Login.btnLogin.PerformClick()
     End Sub
 
     ''' <summary>Lets queued window work (such as a Shown form's layout) run.</summary>
