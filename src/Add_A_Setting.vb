@@ -443,62 +443,7 @@ Public Class Add_A_Setting
         Dim New_Piano_Number As Integer
         Dim New_Piano_USB_Port As String
         Dim New_Setting_Source As Integer
-        If TextBox1.Text = "" Then
-            MsgBox("Please enter a setting name")
-            Exit Sub
-        End If
-        If ComboBox1.Text = "" Then
-            MsgBox("Please Select an instrument")
-            Exit Sub
-        End If
-        If PC_Volume.Text = "" Then
-            MsgBox("Enter a value For PC volume")
-            Exit Sub
-        Else
-            ' Integer.Parse throws FormatException on non-numeric text. The accepted range is 0 to
-            ' 100 inclusive. Or does not short-circuit, so both parses always run.
-            If Integer.Parse(PC_Volume.Text) > 100 Or Integer.Parse(PC_Volume.Text) < 0 Then
-                MsgBox("Enter a value For PC volume from 0 To 100 (percent)")
-                Exit Sub
-            End If
-        End If
-        ' Instrument codes are read by letter. A first letter O needs an organ model and volume, a
-        ' first or last letter P needs a piano model, and only OP needs both MIDI interfaces.
-        If Strings.Left(ComboBox1.SelectedItem.ToString, 1) = "O" And ComboBox2.SelectedIndex = -1 Then
-            MsgBox("Select organ model")
-            Exit Sub
-        End If
-
-        If Strings.Left(ComboBox1.SelectedItem.ToString, 1) = "O" And TextBox2.Text.ToString = "" Then
-            MsgBox("Select organ adjustment volume (100 Is Default)")
-            Exit Sub
-        End If
-        If ComboBox1.SelectedItem.ToString = "OP" And ComboBox7.Text.ToString = "" Then
-            MsgBox("Select Organ MIDI Interface")
-            Exit Sub
-        End If
-
-        If (Strings.Left(ComboBox1.SelectedItem.ToString, 1) = "P" Or Strings.Right(ComboBox1.SelectedItem.ToString, 1) = "P") And ComboBox3.SelectedIndex = -1 Then
-            MsgBox("Select piano model")
-            Exit Sub
-        End If
-
-        If ComboBox1.SelectedItem.ToString = "OP" And ComboBox8.Text.ToString = "" Then
-            MsgBox("Select Piano MIDI Interface")
-            Exit Sub
-        End If
-
-        ' MP3 and Android sources are accepted only with codes starting with M. USB is accepted
-        ' only with codes that do not start with M.
-        If (ComboBox4.SelectedItem.ToString = "MP3" Or ComboBox4.SelectedItem.ToString = "Android") And Strings.Left(ComboBox1.SelectedItem.ToString, 1) <> "M" Then
-            MsgBox("MP3 player cannot be selected For Organ Or Piano options.  Select M for Instrument or select a different source.")
-            Exit Sub
-        End If
-
-        If ComboBox4.SelectedItem.ToString = "USB" And Strings.Left(ComboBox1.SelectedItem.ToString, 1) = "M" Then
-            MsgBox("USB cannot be selected For MP3 only play.  Choose either Computer Or MP3 Player")
-            Exit Sub
-        End If
+        If Not Setting_Inputs_OK() Then Exit Sub
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -732,6 +677,69 @@ Public Class Add_A_Setting
 
         Me.Cursor = Cursors.Default
     End Sub
+
+    ''' <summary>
+    ''' The input checks Save Setting makes, each with its message; Edit_A_Setting's Save makes them too.
+    ''' </summary>
+    Protected Function Setting_Inputs_OK() As Boolean
+        If TextBox1.Text = "" Then
+            MsgBox("Please enter a setting name")
+            Return False
+        End If
+        If ComboBox1.Text = "" Then
+            MsgBox("Please Select an instrument")
+            Return False
+        End If
+        If PC_Volume.Text = "" Then
+            MsgBox("Enter a value For PC volume")
+            Return False
+        Else
+            ' Integer.Parse throws FormatException on non-numeric text. The accepted range is 0 to
+            ' 100 inclusive. Or does not short-circuit, so both parses always run.
+            If Integer.Parse(PC_Volume.Text) > 100 Or Integer.Parse(PC_Volume.Text) < 0 Then
+                MsgBox("Enter a value For PC volume from 0 To 100 (percent)")
+                Return False
+            End If
+        End If
+        ' Instrument codes are read by letter. A first letter O needs an organ model and volume, a
+        ' first or last letter P needs a piano model, and only OP needs both MIDI interfaces.
+        If Strings.Left(ComboBox1.SelectedItem.ToString, 1) = "O" And ComboBox2.SelectedIndex = -1 Then
+            MsgBox("Select organ model")
+            Return False
+        End If
+
+        If Strings.Left(ComboBox1.SelectedItem.ToString, 1) = "O" And TextBox2.Text.ToString = "" Then
+            MsgBox("Select organ adjustment volume (100 Is Default)")
+            Return False
+        End If
+        If ComboBox1.SelectedItem.ToString = "OP" And ComboBox7.Text.ToString = "" Then
+            MsgBox("Select Organ MIDI Interface")
+            Return False
+        End If
+
+        If (Strings.Left(ComboBox1.SelectedItem.ToString, 1) = "P" Or Strings.Right(ComboBox1.SelectedItem.ToString, 1) = "P") And ComboBox3.SelectedIndex = -1 Then
+            MsgBox("Select piano model")
+            Return False
+        End If
+
+        If ComboBox1.SelectedItem.ToString = "OP" And ComboBox8.Text.ToString = "" Then
+            MsgBox("Select Piano MIDI Interface")
+            Return False
+        End If
+
+        ' MP3 and Android sources are accepted only with codes starting with M. USB is accepted
+        ' only with codes that do not start with M.
+        If (ComboBox4.SelectedItem.ToString = "MP3" Or ComboBox4.SelectedItem.ToString = "Android") And Strings.Left(ComboBox1.SelectedItem.ToString, 1) <> "M" Then
+            MsgBox("MP3 player cannot be selected For Organ Or Piano options.  Select M for Instrument or select a different source.")
+            Return False
+        End If
+
+        If ComboBox4.SelectedItem.ToString = "USB" And Strings.Left(ComboBox1.SelectedItem.ToString, 1) = "M" Then
+            MsgBox("USB cannot be selected For MP3 only play.  Choose either Computer Or MP3 Player")
+            Return False
+        End If
+        Return True
+    End Function
 
     ''' <summary>
     ''' Writes the sort order held in each slot against the ID currently in that slot, so the order

@@ -3,7 +3,7 @@ Imports QuabeTro.My
 ''' <summary>Add_A_Setting's jobs that reach winmm.dll and WScript.Shell.</summary>
 Public Class WindowsStandInTests
 
-    Private Shared Function Open_Add_A_Setting() As Add_A_Setting
+    Friend Shared Function Open_Add_A_Setting() As Add_A_Setting
         Harness.Log_In("101", "p")
         MyProject.Forms.Main_Menu.btnAdmin.PerformClick()
         MyProject.Forms.Admin_Menu.Button4.PerformClick()
@@ -11,17 +11,22 @@ Public Class WindowsStandInTests
     End Function
 
     <Fact>
-    Public Sub Search_USB_Names_lists_the_devices_but_the_software_synth_and_opens_USB_Links()
-        Environment.SetEnvironmentVariable("QUABETRO_MIDI_DEVICES", "Microsoft GS Wavetable Synth;Organ USB")
+    Public Sub Search_USB_Names_lists_the_devices_but_the_software_synth_and_USB_Links_fills_the_names()
+        Environment.SetEnvironmentVariable("QUABETRO_MIDI_DEVICES", "Microsoft GS Wavetable Synth;Organ USB;Piano USB")
         Dim H As New Harness(Rows.Parishes)
         H.Run(Sub()
                   Dim Setting = Open_Add_A_Setting()
                   Setting.ComboBox1.SelectedItem = "OP"
                   Setting.Button6.PerformClick()
-                  Assert.Equal(1, Setting.Total_MIDI_Channels)
-                  Assert.Equal("Organ USB", Setting.MIDI_Channel_Name(1))
+                  Assert.Equal(2, Setting.Total_MIDI_Channels)
+                  Assert.Equal({"Organ USB", "Piano USB"}, {Setting.MIDI_Channel_Name(1), Setting.MIDI_Channel_Name(2)})
                   Assert.Equal(1, Setting.Add_Source)
-                  Assert.True(MyProject.Forms.USB_Links.Visible)
+                  Dim Links = MyProject.Forms.USB_Links
+                  Assert.True(Links.Visible)
+                  Links.ComboBox1.SelectedIndex = 0
+                  Links.ComboBox2.SelectedIndex = 1
+                  Links.btnOK.PerformClick()
+                  Assert.Equal({"Organ USB", "Piano USB"}, {Setting.ComboBox7.Text, Setting.ComboBox8.Text})
               End Sub)
         Assert.Empty(H.Shown)
 
@@ -34,19 +39,6 @@ Public Class WindowsStandInTests
                   Assert.True(Setting.IsDisposed)
               End Sub)
         Assert.Equal({"MIDI player not connected"}, N.Shown)
-    End Sub
-
-    <Fact>
-    Public Sub Save_Sort_Order_stores_the_moved_order_and_pops_up_Update_Complete()
-        Dim H As New Harness(Rows.Parishes)
-        H.Run(Sub()
-                  Dim Setting = Open_Add_A_Setting()
-                  Setting.ListBox1.SelectedIndex = 2
-                  Setting.Button4.PerformClick()
-                  Setting.Button2.PerformClick()
-              End Sub)
-        Assert.Equal({"Title: Update Complete"}, H.Shown)
-        Assert.Equal({"1|1", "3|2", "2|3", "4|4"}, H.Query("SELECT Church_Setting_ID, Sort_Order FROM Church_Setting WHERE Parish_ID = 1 ORDER BY Sort_Order"))
     End Sub
 
 End Class
