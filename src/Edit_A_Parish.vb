@@ -293,6 +293,13 @@ Public Class Edit_A_Parish
                 MsgBox("Problem updaing data file - notify administrator")
                 End
             End Try
+            StrSql = "Update Parish_Master Set Music_Director_Name = @Name, Music_Director_Tel = @Tel, Music_Director_Email = @Email Where Parish_ID = @Parish_ID;"
+            cmd = New SqlClient.SqlCommand(StrSql, MyConnection)
+            cmd.Parameters.AddWithValue("@Name", TextBox12.Text)
+            cmd.Parameters.AddWithValue("@Tel", TextBox13.Text)
+            cmd.Parameters.AddWithValue("@Email", TextBox14.Text)
+            cmd.Parameters.AddWithValue("@Parish_ID", Parish_ID)
+            cmd.ExecuteNonQuery()
             ' Active is written as a literal 1 or 0, from the check box state.
             If CheckBox1.Checked Then StrSql = "Update Parish_Master Set Active = 1 " Else StrSql = "Update Parish_Master Set Active = 0 "
             StrSql = StrSql & "Where Parish_ID = " & Parish_ID & ";"
@@ -453,6 +460,13 @@ Public Class Edit_A_Parish
                 MsgBox("Problem updaing data file - notify administrator")
                 End
             End Try
+            StrSql = "Update Parish_Master Set Music_Director_Name = @Name, Music_Director_Tel = @Tel, Music_Director_Email = @Email Where Parish_ID = @Parish_ID;"
+            cmd = New SqlClient.SqlCommand(StrSql, MyConnection)
+            cmd.Parameters.AddWithValue("@Name", TextBox12.Text)
+            cmd.Parameters.AddWithValue("@Tel", TextBox13.Text)
+            cmd.Parameters.AddWithValue("@Email", TextBox14.Text)
+            cmd.Parameters.AddWithValue("@Parish_ID", Parish_ID)
+            cmd.ExecuteNonQuery()
             If CheckBox1.Checked Then StrSql = "Update Parish_Master Set Active = 1 " Else StrSql = "Update Parish_Master Set Active = 0 "
             StrSql = StrSql & "Where Parish_ID = " & Parish_ID & ";"
             cmd = New SqlClient.SqlCommand(StrSql, MyConnection)

@@ -17,6 +17,7 @@ Public Class Edit_A_Setting
 
     Private Sub Edit_A_Setting_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Label1.Text = "Edit a Service Setting"
+        btnSave.Bounds = Button1.Bounds
         Button1.Visible = False
         Button2.Visible = False
         Button4.Visible = False
