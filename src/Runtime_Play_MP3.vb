@@ -40,8 +40,8 @@ Public Class Runtime_Play_MP3
     End Sub
 
     Private Sub Reduce_Volume_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reduce_Volume.Click
-        ' VB "/" gives a Double that the Integer rounds, so 100 becomes 33, 11, 4, then 1, and the
-        ' fifth press closes the window.
+        ' VB "/" gives a Double that the Integer rounds, so 100 becomes 33, 11, 4, then 1, and that
+        ' fourth press closes the window.
         Volume = Volume / 3
         AxWindowsMediaPlayer1.settings.volume = Volume
         If Volume < 2 Then

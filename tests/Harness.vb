@@ -102,8 +102,4 @@ Public Class Harness
         MyProject.Forms.Login.btnLogin.PerformClick()
     End Sub
 
-    ''' <summary>Lets queued window work (such as a Shown form's layout) run.</summary>
-    Public Shared Sub Pump()
-        Application.DoEvents()
-    End Sub
 End Class
