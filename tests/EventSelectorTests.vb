@@ -2,10 +2,6 @@ Imports QuabeTro.My
 
 Public Class EventSelectorTests
 
-    Private Shared Function Items(list As ListBox) As String()
-        Return list.Items.Cast(Of Object)().Select(Function(i) i.ToString()).ToArray()
-    End Function
-
     Private Shared Function Open_Event_Selector(member As String, password As String) As Event_Selector
         Harness.Log_In(member, password)
         MyProject.Forms.Main_Menu.ListBox1.SelectedIndex = 0
@@ -19,12 +15,12 @@ Public Class EventSelectorTests
         H.Answers.Enqueue(DialogResult.Yes)
         H.Run(Sub()
                   Dim Selector = Open_Event_Selector("101", "p")
-                  Assert.Equal({"Prelude", "Gloria"}, Items(Selector.ListBox1))
-                  Assert.Equal({"Entrance", "Offertory", "Recessional"}, Items(Selector.ListBox2))
+                  Assert.Equal({"Prelude", "Gloria"}, Harness.Items(Selector.ListBox1))
+                  Assert.Equal({"Entrance", "Offertory", "Recessional"}, Harness.Items(Selector.ListBox2))
                   Selector.ListBox1.SelectedIndex = 1
                   Selector.ListBox2.SelectedIndex = 3
-                  Assert.Equal({"Prelude", "Recessional"}, Items(Selector.ListBox1))
-                  Assert.Equal({"Entrance", "Gloria", "Offertory"}, Items(Selector.ListBox2))
+                  Assert.Equal({"Prelude", "Recessional"}, Harness.Items(Selector.ListBox1))
+                  Assert.Equal({"Entrance", "Gloria", "Offertory"}, Harness.Items(Selector.ListBox2))
                   Selector.btnSave_and_Close.PerformClick()
                   Assert.True(MyProject.Forms.Main_Menu.Visible)
               End Sub)

@@ -94,6 +94,11 @@ Public Class Harness
         Next
     End Sub
 
+    ''' <summary>A list box's items as text.</summary>
+    Public Shared Function Items(list As ListBox) As String()
+        Return list.Items.Cast(Of Object)().Select(Function(i) i.ToString()).ToArray()
+    End Function
+
     ''' <summary>Logs in through the Login form, as a user does.</summary>
     Public Shared Sub Log_In(member As String, password As String)
         MyProject.Forms.Login.Show()

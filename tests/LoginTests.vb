@@ -2,10 +2,6 @@ Imports QuabeTro.My
 
 Public Class LoginTests
 
-    Private Shared Function Items(list As ListBox) As String()
-        Return list.Items.Cast(Of Object)().Select(Function(i) i.ToString()).ToArray()
-    End Function
-
     <Fact>
     Public Sub Member_reaches_the_main_menu_with_the_parish_and_only_the_members_active_settings()
         Dim H As New Harness(Rows.Parishes)
@@ -15,7 +11,7 @@ Public Class LoginTests
                   Assert.True(Menu.Visible)
                   Assert.False(MyProject.Forms.Login.Visible)
                   Assert.Equal("St Anne", Menu.Label2.Text)
-                  Assert.Equal({"Sunday 9", "Misa"}, Items(Menu.ListBox1))
+                  Assert.Equal({"Sunday 9", "Misa"}, Harness.Items(Menu.ListBox1))
                   Menu.ListBox1.SelectedIndex = 1
                   Assert.Equal(3, Menu.Selected_Liturgy_Number)
               End Sub)
@@ -30,18 +26,18 @@ Public Class LoginTests
                   Dim Master = MyProject.Forms.Master_Menu
                   Assert.True(Master.Visible)
                   Master.btnMain_Menu.PerformClick()
-                  Assert.Equal({"Grace", "St Anne"}, Items(Master.ListBox1))
+                  Assert.Equal({"Grace", "St Anne"}, Harness.Items(Master.ListBox1))
                   Master.ListBox1.SelectedIndex = 0
                   Master.btnMain_Menu.PerformClick()
                   Assert.Equal("Grace", MyProject.Forms.Main_Menu.Label2.Text)
-                  Assert.Equal({"Eucharist"}, Items(MyProject.Forms.Main_Menu.ListBox1))
+                  Assert.Equal({"Eucharist"}, Harness.Items(MyProject.Forms.Main_Menu.ListBox1))
                   Assert.Equal(5, MyProject.Forms.Main_Menu.Selected_Liturgy_Number)
                   MyProject.Forms.Main_Menu.btnQuit.PerformClick()
                   Assert.True(Master.Visible)
                   Master.ListBox1.SelectedIndex = 1
                   Master.btnMain_Menu.PerformClick()
                   Assert.Equal("St Anne", MyProject.Forms.Main_Menu.Label2.Text)
-                  Assert.Equal({"Sunday 9", "Sunday 11", "Misa"}, Items(MyProject.Forms.Main_Menu.ListBox1))
+                  Assert.Equal({"Sunday 9", "Sunday 11", "Misa"}, Harness.Items(MyProject.Forms.Main_Menu.ListBox1))
               End Sub)
         Assert.Equal({"Please select a parish"}, H.Shown)
     End Sub

@@ -3,10 +3,6 @@ Imports QuabeTro.My
 ''' <summary>The parish and member admin: Edit_A_Parish, Add_A_Parish, Add_A_Member, Edit_A_Member.</summary>
 Public Class ParishMemberTests
 
-    Private Shared Function Items(list As ListBox) As String()
-        Return list.Items.Cast(Of Object)().Select(Function(i) i.ToString()).ToArray()
-    End Function
-
     Private Shared Function Open_Admin_As_Master() As Admin_Menu
         Harness.Log_In("100", "m")
         MyProject.Forms.Master_Menu.ListBox1.SelectedIndex = 1
@@ -16,7 +12,7 @@ Public Class ParishMemberTests
 
     Private Shared Function Main_Menu_Settings(member As String, password As String) As String()
         Harness.Log_In(member, password)
-        Return Items(MyProject.Forms.Main_Menu.ListBox1)
+        Return Harness.Items(MyProject.Forms.Main_Menu.ListBox1)
     End Function
 
     <Fact>
@@ -25,7 +21,7 @@ Public Class ParishMemberTests
         H.Run(Sub()
                   Open_Admin_As_Master().Button2.PerformClick()
                   Dim Parish = MyProject.Forms.Edit_A_Parish
-                  Assert.Equal({"Grace, Salem, OR", "St Anne, Dover, DE"}, Items(Parish.ListBox1))
+                  Assert.Equal({"Grace, Salem, OR", "St Anne, Dover, DE"}, Harness.Items(Parish.ListBox1))
                   Parish.ListBox1.SelectedIndex = 1
                   Assert.Equal({"St Anne", "Catholic", "Dover", "DE", "St Anne.jpg"}, {Parish.TextBox1.Text, Parish.ComboBox1.Text, Parish.TextBox4.Text, Parish.TextBox5.Text, Parish.TextBox11.Text})
                   Parish.ComboBox1.SelectedIndex = 2
@@ -49,7 +45,7 @@ Public Class ParishMemberTests
                   Parish.ListBox1.SelectedIndex = 1
                   Parish.TextBox1.Text = "St Agnes"
                   Parish.Button2.PerformClick()
-                  Assert.Equal({"Grace, Salem, OR", "St Agnes, Dover, DE"}, Items(Parish.ListBox1))
+                  Assert.Equal({"Grace, Salem, OR", "St Agnes, Dover, DE"}, Harness.Items(Parish.ListBox1))
                   Assert.Equal("", Parish.TextBox4.Text)
                   Parish.ListBox1.SelectedIndex = 0
                   Parish.ComboBox1.SelectedIndex = -1
@@ -79,7 +75,7 @@ Public Class ParishMemberTests
                   Assert.Equal("", Parish.TextBox1.Text)
                   Parish.btnQuit.PerformClick()
                   MyProject.Forms.Admin_Menu.Button2.PerformClick()
-                  Assert.Contains("St Luke, Akron, OH", Items(MyProject.Forms.Edit_A_Parish.ListBox1))
+                  Assert.Contains("St Luke, Akron, OH", Harness.Items(MyProject.Forms.Edit_A_Parish.ListBox1))
               End Sub)
         Assert.Equal({"Click on the denomination to make sure that it is selected", "Update Complete"}, H.Shown)
         Assert.Equal({"3|St Luke|2|Akron|OH|Lou|1"}, H.Query("SELECT Parish_ID, Parish_Name, Denomination, City, State, Music_Director_Name, Active FROM Parish_Master WHERE Parish_ID = 3"))
@@ -114,7 +110,7 @@ Public Class ParishMemberTests
                   MyProject.Forms.Main_Menu.btnAdmin.PerformClick()
                   MyProject.Forms.Admin_Menu.Button8.PerformClick()
                   Dim Member = MyProject.Forms.Edit_A_Member
-                  Assert.Equal({"Demo", "Mary", "Master"}, Items(Member.ListBox1))
+                  Assert.Equal({"Demo", "Mary", "Master"}, Harness.Items(Member.ListBox1))
                   Member.ListBox1.SelectedIndex = 1
                   Assert.Equal({"Mary", "p"}, {Member.TextBox1.Text, Member.TextBox2.Text})
                   Assert.Equal({0, 2, 3}, Member.CheckedListBox1.CheckedIndices.Cast(Of Integer)().ToArray())

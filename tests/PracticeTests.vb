@@ -3,10 +3,6 @@ Imports QuabeTro.My
 ''' <summary>CTC Practice: Practice_Login, Practice_Master_Menu, Practice_Main_Menu, Practice_Play_Selection.</summary>
 Public Class PracticeTests
 
-    Private Shared Function Items(list As ListBox) As String()
-        Return list.Items.Cast(Of Object)().Select(Function(i) i.ToString()).ToArray()
-    End Function
-
     Private Shared Sub Practice_Log_In(member As String, password As String)
         MyProject.Forms.Starting_Menu.Show()
         MyProject.Forms.Starting_Menu.CTC_Practice.PerformClick()
@@ -24,7 +20,7 @@ Public Class PracticeTests
                   Dim Menu = MyProject.Forms.Practice_Main_Menu
                   Assert.True(Menu.Visible)
                   Assert.Equal("St Anne", Menu.Label2.Text)
-                  Assert.Equal({"Sunday 9", "Misa"}, Items(Menu.ListBox1))
+                  Assert.Equal({"Sunday 9", "Misa"}, Harness.Items(Menu.ListBox1))
                   Menu.btnPlay_Music.PerformClick()
                   Menu.ListBox1.SelectedIndex = 1
                   Assert.Equal(3, MyProject.Forms.Practice_Login.Selected_Liturgy_Number)
@@ -42,7 +38,7 @@ Public Class PracticeTests
                   Master.ListBox1.SelectedIndex = 0
                   Master.btnMain_Menu.PerformClick()
                   Assert.Equal("Grace", MyProject.Forms.Practice_Main_Menu.Label2.Text)
-                  Assert.Equal({"Eucharist"}, Items(MyProject.Forms.Practice_Main_Menu.ListBox1))
+                  Assert.Equal({"Eucharist"}, Harness.Items(MyProject.Forms.Practice_Main_Menu.ListBox1))
                   Assert.Equal(5, MyProject.Forms.Practice_Login.Selected_Liturgy_Number)
               End Sub)
     End Sub
@@ -57,7 +53,7 @@ Public Class PracticeTests
                   MyProject.Forms.Practice_Main_Menu.btnPlay_Music.PerformClick()
                   Dim Songs = MyProject.Forms.Practice_Play_Selection
                   Assert.Equal({"St Anne", "Sunday 9"}, {Songs.Label1.Text, Songs.Label2.Text})
-                  Assert.Equal({"Prelude:  Jesu Joy", "Entrance:  Holy God", "Offertory:  Ave Maria"}, Items(Songs.ListBox1))
+                  Assert.Equal({"Prelude:  Jesu Joy", "Entrance:  Holy God", "Offertory:  Ave Maria"}, Harness.Items(Songs.ListBox1))
                   Songs.btnPlay.PerformClick()
                   Songs.ListBox1.SelectedIndex = 0
                   Songs.btnPlay.PerformClick()
