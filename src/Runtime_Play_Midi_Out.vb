@@ -7,10 +7,8 @@ Imports NAudio.Midi
 ''' </summary>
 Public Class Runtime_Play_Midi_Out
 
-    Declare Function midiOutGetNumDevs Lib "winmm.dll" () As Integer
-    Declare Function midiOutGetDevCaps Lib "winmm.dll" Alias "midiOutGetDevCapsA" (ByVal uDeviceID As Integer, ByRef lpCaps As Add_A_Setting.MIDIOUTCAPS, ByVal uSize As Integer) As Integer
+    ' midiOutGetNumDevs, midiOutGetDevCaps and midiOutShortMsg are Add_A_Setting's declarations.
     Declare Function midiOutOpen Lib "winmm.dll" (ByRef hMidiOut As Integer, ByVal uDeviceID As Integer, ByVal dwCallback As IntPtr, ByVal dwInstance As IntPtr, ByVal dwFlags As Integer) As Integer
-    Declare Function midiOutShortMsg Lib "winmm.dll" (ByVal hMidiOut As Integer, ByVal dwMsg As Integer) As Integer
     Declare Function midiOutReset Lib "winmm.dll" (ByVal hMidiOut As Integer) As Integer
     Declare Function midiOutClose Lib "winmm.dll" (ByVal hMidiOut As Integer) As Integer
 
@@ -42,14 +40,14 @@ Public Class Runtime_Play_Midi_Out
         Else
             Interface_Name = Runtime_Play_Selection.Organ_USB_Interface
         End If
-        NumDevs = midiOutGetNumDevs()
+        NumDevs = Add_A_Setting.midiOutGetNumDevs()
         If NumDevs = 0 Then
             MsgBox("MIDI player not connected")
             Me.Close()
             Exit Sub
         End If
         For uDeviceID = 0 To NumDevs - 1
-            If midiOutGetDevCaps(uDeviceID, lpCaps, Runtime.InteropServices.Marshal.SizeOf(lpCaps)) = 0 AndAlso lpCaps.szPname = Interface_Name Then
+            If Add_A_Setting.midiOutGetDevCaps(uDeviceID, lpCaps, Runtime.InteropServices.Marshal.SizeOf(lpCaps)) = 0 AndAlso lpCaps.szPname = Interface_Name Then
                 Device = uDeviceID
                 Exit For
             End If
@@ -118,7 +116,7 @@ Public Class Runtime_Play_Midi_Out
                 Thread.Sleep(1)
             End While
             If Stopping Then Exit Sub
-            midiOutShortMsg(hMidiOut, Messages(x))
+            Add_A_Setting.midiOutShortMsg(hMidiOut, Messages(x))
         Next
         BeginInvoke(New MethodInvoker(AddressOf Stop_Play))
     End Sub
