@@ -176,6 +176,7 @@ Public Class Practice_Main_Menu
             End
         End Try
         dr.Close()
+        MyConnection.Close()
         No_of_Songs = Counter
         Practice_Play_Selection.Show()
 

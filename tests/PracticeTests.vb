@@ -61,6 +61,11 @@ Public Class PracticeTests
                   Songs.btnQuit.PerformClick()
                   Assert.True(Songs.IsDisposed)
                   Assert.True(MyProject.Forms.Practice_Main_Menu.Visible)
+                  MyProject.Forms.Practice_Main_Menu.ListBox1.SelectedIndex = 1
+                  MyProject.Forms.Practice_Main_Menu.btnPlay_Music.PerformClick()
+                  Songs = MyProject.Forms.Practice_Play_Selection
+                  Assert.Equal("Misa", Songs.Label2.Text)
+                  Assert.Equal({"Entrance:  Pescador"}, Harness.Items(Songs.ListBox1))
               End Sub)
         Assert.Equal({"Please select a song"}, H.Shown)
     End Sub
