@@ -163,9 +163,9 @@ Public Class Add_A_Setting
             While dr.Read
                 ComboBox1.Items.Add(Trim(dr("Instrument")))
             End While
-        Catch IOException As System.IO.IOException
-            ' Only IOException is handled here. End stops the whole application, not just this
-            ' form.
+        Catch ex As SqlException
+            ' Only a database error is handled here. End stops the whole application, not just
+            ' this form.
             Me.Cursor = Cursors.Default
             MsgBox("Problem reading data file - notify administrator")
             End
@@ -182,7 +182,7 @@ Public Class Add_A_Setting
             While dr.Read
                 ComboBox4.Items.Add(Trim(dr("Source")))
             End While
-        Catch IOException As System.IO.IOException
+        Catch ex As SqlException
             Me.Cursor = Cursors.Default
             MsgBox("Problem reading data file - notify administrator")
             End
@@ -208,7 +208,7 @@ Public Class Add_A_Setting
                 ComboBox2.Items.Add(dr("Organ_Name"))
             End While
             Total_Organs = X
-        Catch IOException As System.IO.IOException
+        Catch ex As SqlException
             Me.Cursor = Cursors.Default
             MsgBox("Problem reading data file - notify administrator")
             End
@@ -229,7 +229,7 @@ Public Class Add_A_Setting
                 X = X + 1
             End While
 
-        Catch IOException As System.IO.IOException
+        Catch ex As SqlException
             Me.Cursor = Cursors.Default
             MsgBox("Problem reading data file - notify administrator")
             End
@@ -252,7 +252,7 @@ Public Class Add_A_Setting
                 ComboBox3.Items.Add(dr("Name"))
             End While
             Total_Pianos = X
-        Catch IOException As System.IO.IOException
+        Catch ex As SqlException
             Me.Cursor = Cursors.Default
             MsgBox("Problem reading data file - notify administrator")
             End
@@ -273,7 +273,7 @@ Public Class Add_A_Setting
                 X = X + 1
             End While
 
-        Catch IOException As System.IO.IOException
+        Catch ex As SqlException
             Me.Cursor = Cursors.Default
             MsgBox("Problem reading data file - notify administrator")
             End
@@ -295,7 +295,7 @@ Public Class Add_A_Setting
                 ComboBox6.Items.Add(dr("Name"))
             End While
             Total_Pianos = X
-        Catch IOException As System.IO.IOException
+        Catch ex As SqlException
             Me.Cursor = Cursors.Default
             MsgBox("Problem reading data file - notify administrator")
             End
@@ -318,7 +318,7 @@ Public Class Add_A_Setting
             While dr.Read
                 X = X + 1
                 ' Slots run from 1 to 30, so at most 30 settings fit. A 31st row raises
-                ' IndexOutOfRangeException, which the IOException handler does not catch.
+                ' IndexOutOfRangeException, which the SqlException handler does not catch.
                 Setting_ID(X) = dr("Church_Setting_ID")
                 Setting_Name(X) = dr("Church_Setting_Descrip")
                 Setting_Sort_Order(X) = dr("Sort_Order")
@@ -398,7 +398,7 @@ Public Class Add_A_Setting
                 End If
             End While
             Total_Settings = X
-        Catch IOException As System.IO.IOException
+        Catch ex As SqlException
             Me.Cursor = Cursors.Default
             MsgBox("Problem reading data file - notify administrator")
             End
@@ -410,10 +410,10 @@ Public Class Add_A_Setting
                     ' The name is padded with spaces and cut to 30 characters so the status column
                     ' lines up in the fixed-width Lucida Console font. For example, "Chapel" (6
                     ' characters) gets 24 trailing spaces, then four spaces and "Active". Longer
-                    ' names are cut at 30. The name comes from slot Setting_Sort_Order(X).
-                    List_Input = Strings.Left(Setting_Name(Setting_Sort_Order(X)) & "                               ", 30) & "    Active"
+                    ' names are cut at 30.
+                    List_Input = Strings.Left(Setting_Name(X) & "                               ", 30) & "    Active"
                 Else
-                    List_Input = Strings.Left(Setting_Name(Setting_Sort_Order(X)) & "                               ", 30) & "    Inactive"
+                    List_Input = Strings.Left(Setting_Name(X) & "                               ", 30) & "    Inactive"
                 End If
                 ListBox1.Items.Add(List_Input)
             Next
@@ -469,9 +469,9 @@ Public Class Add_A_Setting
 
         'Define values needed for push
         Total_Settings = Total_Settings + 1
-        ' The new setting always goes last, so its sort order is the new count. With 4 settings
-        ' loaded it gets 5.
-        New_Sort_Number = Total_Settings
+        ' The new setting always goes last, one past the last loaded sort order. With 4 settings
+        ' loaded at 1 to 4 it gets 5.
+        New_Sort_Number = Setting_Sort_Order(Total_Settings - 1) + 1
         New_Setting_Name = TextBox1.Text
         New_Instrument = ComboBox1.Text
         ' Media_Source stores the 1-based position of the chosen entry in ComboBox4. ComboBox4
@@ -580,9 +580,9 @@ Public Class Add_A_Setting
         cmd.Parameters.AddWithValue("@Hymnal_2", New_Hymnal_2)
         cmd.ExecuteNonQuery()
 
-        ' Slot Total_Settings is the new last row, matching New_Sort_Number, so the list and Save
+        ' Slot Total_Settings is the new last row, holding New_Sort_Number, so the list and Save
         ' Sort Order see it in last place.
-        Setting_Sort_Order(Total_Settings) = Total_Settings
+        Setting_Sort_Order(Total_Settings) = New_Sort_Number
         Setting_Name(Total_Settings) = TextBox1.Text
         Setting_Voice(Total_Settings) = 0
         Setting_PC_Volume(Total_Settings) = PC_Volume.Text
@@ -612,9 +612,9 @@ Public Class Add_A_Setting
         ListBox1.Items.Clear()
         For X = 1 To Total_Settings
             If Setting_Active(X) = True Then
-                List_Input = Strings.Left(Setting_Name(Setting_Sort_Order(X)) & "                               ", 30) & "    Active"
+                List_Input = Strings.Left(Setting_Name(X) & "                               ", 30) & "    Active"
             Else
-                List_Input = Strings.Left(Setting_Name(Setting_Sort_Order(X)) & "                               ", 30) & "    Inactive"
+                List_Input = Strings.Left(Setting_Name(X) & "                               ", 30) & "    Inactive"
             End If
             ListBox1.Items.Add(List_Input)
         Next
@@ -627,10 +627,10 @@ Public Class Add_A_Setting
         'Read Current Settings for Parish
         StrSql = "Select Church_Setting_ID "
         StrSql = StrSql & "From Church_Setting "
-        StrSql = StrSql & "Where Parish_ID = @Parish_ID "
+        StrSql = StrSql & "Where Parish_ID = @Parish_ID And GeniSys <> 1 "
         StrSql = StrSql & "Order By Sort_Order;"
-        ' Refills Setting_ID in Sort_Order order, so the last slot holds the new row's ID when
-        ' Save Sort Order runs.
+        ' Refills Setting_ID in Sort_Order order, without the GeniSys rows the load leaves out, so
+        ' the last slot holds the new row's ID when Save Sort Order runs.
         cmd = New SqlCommand(StrSql, MyConnection)
         cmd.Parameters.AddWithValue("@Parish_ID", Parish_ID)
         Try
@@ -641,7 +641,7 @@ Public Class Add_A_Setting
                 Setting_ID(X) = dr("Church_Setting_ID")
             End While
 
-        Catch IOException As System.IO.IOException
+        Catch ex As SqlException
             Me.Cursor = Cursors.Default
             MsgBox("Problem reading data file - notify administrator")
             End
@@ -765,7 +765,7 @@ Public Class Add_A_Setting
             Try
                 cmd.ExecuteNonQuery()
 
-            Catch IOException As System.IO.IOException
+            Catch ex As SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
@@ -878,9 +878,9 @@ Public Class Add_A_Setting
             ListBox1.Items.Clear()
             For X = 1 To Total_Settings
                 If Setting_Active(X) = True Then
-                    List_Input = Strings.Left(Setting_Name(Setting_Sort_Order(X)) & "                               ", 30) & "    Active"
+                    List_Input = Strings.Left(Setting_Name(X) & "                               ", 30) & "    Active"
                 Else
-                    List_Input = Strings.Left(Setting_Name(Setting_Sort_Order(X)) & "                               ", 30) & "    Inactive"
+                    List_Input = Strings.Left(Setting_Name(X) & "                               ", 30) & "    Inactive"
                 End If
                 ListBox1.Items.Add(List_Input)
             Next
@@ -983,9 +983,9 @@ Public Class Add_A_Setting
             ListBox1.Items.Clear()
             For X = 1 To Total_Settings
                 If Setting_Active(X) = True Then
-                    List_Input = Strings.Left(Setting_Name(Setting_Sort_Order(X)) & "                               ", 30) & "    Active"
+                    List_Input = Strings.Left(Setting_Name(X) & "                               ", 30) & "    Active"
                 Else
-                    List_Input = Strings.Left(Setting_Name(Setting_Sort_Order(X)) & "                               ", 30) & "    Inactive"
+                    List_Input = Strings.Left(Setting_Name(X) & "                               ", 30) & "    Inactive"
                 End If
                 ListBox1.Items.Add(List_Input)
             Next

@@ -41,12 +41,14 @@ Public Class Admin_Menu
                 Parish_Name = dr.Item("Parish_Name")
                 Label2.Text = Parish_Name
             End While
-        Catch excpt As IO.IOException
+        Catch excpt As SqlException
             ' End below stops the whole application, not just this form.
             Me.Cursor = Cursors.Default
             MsgBox("Problem reading data file - notify administrator")
             End
         End Try
+        dr.Close()
+        MyConnection.Close()
 
         Parish_Name = Main_Menu.Parish_Name
         ' Only master users get the parish buttons made visible here.

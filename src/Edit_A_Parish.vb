@@ -47,7 +47,7 @@ Public Class Edit_A_Parish
                 ' places must change together.
                 ListBox1.Items.Add(dr.Item("Parish_Name") & ", " & dr.Item("City") & ", " & dr.Item("State"))
             Loop
-        Catch ioEx As System.IO.IOException
+        Catch ex As SqlClient.SqlException
             Me.Cursor = Cursors.Default
             ' End stops the whole application at once, without closing forms or the connection.
             MsgBox("Problem reading Parish Name file - notify administrator")
@@ -59,14 +59,14 @@ Public Class Edit_A_Parish
         ' Reading by Denom_No fixes the combo positions that stored Denomination values refer to.
         StrSql += "Order By Denom_No;"
         Debug.Print(StrSql)
-        Stop
         cmd = New SqlClient.SqlCommand(StrSql, MyConnection)
         Try
             dr = cmd.ExecuteReader
             x = 0
             Do While dr.Read
-                ' The arrays hold 11 entries, indexes 0 to 10. A twelfth denomination row throws
-                ' IndexOutOfRangeException, and the catch then ends the program.
+                ' The arrays grow by one entry for each denomination row.
+                ReDim Preserve Denomination_No(x)
+                ReDim Preserve Denomination_Name(x)
                 Denomination_No(x) = dr.Item("Denom_No")
                 Denomination_Name(x) = dr.Item("Denom_Name")
                 ComboBox1.Items.Add(Denomination_Name(x))
@@ -89,10 +89,10 @@ Public Class Edit_A_Parish
         ' Resetting SelectedIndex to -1 raises this event again, both at the end of this handler
         ' and after a save. This guard ends those nested calls.
         If ListBox1.SelectedIndex = -1 Then Exit Sub
-        ' The limit of 3 splits "Name, City, State" back into its parts. For example, "St Anne,
-        ' Dover, DE" gives "St Anne", " Dover" and " DE". A comma inside the parish name shifts
-        ' the parts, and the lookup below then finds no row.
-        result = Split(ListBox1.SelectedItem.ToString, ",", 3)
+        ' Splits "Name, City, State" back into its parts. For example, "St Anne, Dover, DE" gives
+        ' "St Anne", " Dover" and " DE". The last two parts are city and state, so a comma inside
+        ' the parish name stays in the name.
+        result = Split(ListBox1.SelectedItem.ToString, ",")
 
         File_Name = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "\Dropbox\Church Music\agenda\Song_list.accdb"
         Conn_String = "Data Source=sqlserver.example;Initial Catalog=quabetro;User ID=app_user;Password=YOUR_PASSWORD"
@@ -106,9 +106,9 @@ Public Class Edit_A_Parish
         cmd = New SqlClient.SqlCommand(StrSql, MyConnection)
         ' The name comes first in the list entry with no leading space, so only city and state
         ' need trimming.
-        cmd.Parameters.AddWithValue("@Name", result(0))
-        cmd.Parameters.AddWithValue("@City", Trim(result(1)))
-        cmd.Parameters.AddWithValue("@State", Trim(result(2)))
+        cmd.Parameters.AddWithValue("@Name", Join(result.Take(result.Length - 2).ToArray(), ","))
+        cmd.Parameters.AddWithValue("@City", Trim(result(result.Length - 2)))
+        cmd.Parameters.AddWithValue("@State", Trim(result(result.Length - 1)))
         Try
             dr = cmd.ExecuteReader
             ' Every row matching name, city and state is read. With duplicates, the last row
@@ -119,9 +119,11 @@ Public Class Edit_A_Parish
                 If dr.Item("Denomination") IsNot DBNull.Value Then
                     Denom_no = dr.Item("Denomination")
                     ' The stored Denomination must lie between 0 and Total_Denoms, or setting
-                    ' SelectedIndex throws. When the column is null, the combo keeps whatever it
-                    ' showed before, and a later save writes that earlier value.
+                    ' SelectedIndex throws. When the column is null, no denomination is selected,
+                    ' so a save asks for one.
                     ComboBox1.SelectedIndex = Denom_no
+                Else
+                    ComboBox1.SelectedIndex = -1
                 End If
                 If dr.Item("Address1") IsNot DBNull.Value Then TextBox2.Text = dr.Item("Address1") Else TextBox2.Text = ""
                 If dr.Item("Address2") IsNot DBNull.Value Then TextBox3.Text = dr.Item("Address2") Else TextBox3.Text = ""
@@ -140,7 +142,7 @@ Public Class Edit_A_Parish
                 ' Active has no DBNull check, so the row must hold a value here.
                 CheckBox1.Checked = dr.Item("Active")
             Loop
-        Catch ioEx As System.IO.IOException
+        Catch ex As SqlClient.SqlException
             Me.Cursor = Cursors.Default
             MsgBox("Problem reading data file - notify administrator")
             End
@@ -167,7 +169,7 @@ Public Class Edit_A_Parish
         cmd.Parameters.AddWithValue("@Value", TextBox1.Text)
         Try
             cmd.ExecuteNonQuery()
-        Catch ioEx As System.IO.IOException
+        Catch ex As SqlClient.SqlException
             Me.Cursor = Cursors.Default
             MsgBox("Problem updaing data file - notify administrator")
             End
@@ -186,7 +188,7 @@ Public Class Edit_A_Parish
             cmd = New SqlClient.SqlCommand(StrSql, MyConnection)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
@@ -198,7 +200,7 @@ Public Class Edit_A_Parish
             cmd.Parameters.AddWithValue("@Value", TextBox2.Text)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
@@ -208,7 +210,7 @@ Public Class Edit_A_Parish
             cmd.Parameters.AddWithValue("@Value", TextBox3.Text)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
@@ -218,7 +220,7 @@ Public Class Edit_A_Parish
             cmd.Parameters.AddWithValue("@Value", TextBox4.Text)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
@@ -228,7 +230,7 @@ Public Class Edit_A_Parish
             cmd.Parameters.AddWithValue("@Value", TextBox5.Text)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
@@ -238,7 +240,7 @@ Public Class Edit_A_Parish
             cmd.Parameters.AddWithValue("@Value", TextBox6.Text)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
@@ -248,7 +250,7 @@ Public Class Edit_A_Parish
             cmd.Parameters.AddWithValue("@Value", TextBox7.Text)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
@@ -258,7 +260,7 @@ Public Class Edit_A_Parish
             cmd.Parameters.AddWithValue("@Value", TextBox8.Text)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
@@ -268,7 +270,7 @@ Public Class Edit_A_Parish
             cmd.Parameters.AddWithValue("@Value", TextBox9.Text)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
@@ -278,7 +280,7 @@ Public Class Edit_A_Parish
             cmd.Parameters.AddWithValue("@Value", TextBox10.Text)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
@@ -288,7 +290,7 @@ Public Class Edit_A_Parish
             cmd.Parameters.AddWithValue("@Value", TextBox11.Text)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
@@ -299,14 +301,20 @@ Public Class Edit_A_Parish
             cmd.Parameters.AddWithValue("@Tel", TextBox13.Text)
             cmd.Parameters.AddWithValue("@Email", TextBox14.Text)
             cmd.Parameters.AddWithValue("@Parish_ID", Parish_ID)
-            cmd.ExecuteNonQuery()
+            Try
+                cmd.ExecuteNonQuery()
+            Catch ex As SqlClient.SqlException
+                Me.Cursor = Cursors.Default
+                MsgBox("Problem updating data file - notify administrator")
+                End
+            End Try
             ' Active is written as a literal 1 or 0, from the check box state.
             If CheckBox1.Checked Then StrSql = "Update Parish_Master Set Active = 1 " Else StrSql = "Update Parish_Master Set Active = 0 "
             StrSql = StrSql & "Where Parish_ID = " & Parish_ID & ";"
             cmd = New SqlClient.SqlCommand(StrSql, MyConnection)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updating data file - notify administrator")
                 End
@@ -340,7 +348,7 @@ Public Class Edit_A_Parish
         cmd.Parameters.AddWithValue("@Value", TextBox1.Text)
         Try
             cmd.ExecuteNonQuery()
-        Catch ioEx As System.IO.IOException
+        Catch ex As SqlClient.SqlException
             Me.Cursor = Cursors.Default
             MsgBox("Problem updaing data file - notify administrator")
             End
@@ -355,7 +363,7 @@ Public Class Edit_A_Parish
             cmd = New SqlClient.SqlCommand(StrSql, MyConnection)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
@@ -365,7 +373,7 @@ Public Class Edit_A_Parish
             cmd.Parameters.AddWithValue("@Value", TextBox2.Text)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
@@ -375,7 +383,7 @@ Public Class Edit_A_Parish
             cmd.Parameters.AddWithValue("@Value", TextBox3.Text)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
@@ -385,7 +393,7 @@ Public Class Edit_A_Parish
             cmd.Parameters.AddWithValue("@Value", TextBox4.Text)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
@@ -395,7 +403,7 @@ Public Class Edit_A_Parish
             cmd.Parameters.AddWithValue("@Value", TextBox5.Text)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
@@ -405,7 +413,7 @@ Public Class Edit_A_Parish
             cmd.Parameters.AddWithValue("@Value", TextBox6.Text)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
@@ -415,7 +423,7 @@ Public Class Edit_A_Parish
             cmd.Parameters.AddWithValue("@Value", TextBox7.Text)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
@@ -425,7 +433,7 @@ Public Class Edit_A_Parish
             cmd.Parameters.AddWithValue("@Value", TextBox8.Text)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
@@ -435,7 +443,7 @@ Public Class Edit_A_Parish
             cmd.Parameters.AddWithValue("@Value", TextBox9.Text)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
@@ -445,7 +453,7 @@ Public Class Edit_A_Parish
             cmd.Parameters.AddWithValue("@Value", TextBox10.Text)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
@@ -455,7 +463,7 @@ Public Class Edit_A_Parish
             cmd.Parameters.AddWithValue("@Value", TextBox11.Text)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
@@ -466,21 +474,27 @@ Public Class Edit_A_Parish
             cmd.Parameters.AddWithValue("@Tel", TextBox13.Text)
             cmd.Parameters.AddWithValue("@Email", TextBox14.Text)
             cmd.Parameters.AddWithValue("@Parish_ID", Parish_ID)
-            cmd.ExecuteNonQuery()
+            Try
+                cmd.ExecuteNonQuery()
+            Catch ex As SqlClient.SqlException
+                Me.Cursor = Cursors.Default
+                MsgBox("Problem updating data file - notify administrator")
+                End
+            End Try
             If CheckBox1.Checked Then StrSql = "Update Parish_Master Set Active = 1 " Else StrSql = "Update Parish_Master Set Active = 0 "
             StrSql = StrSql & "Where Parish_ID = " & Parish_ID & ";"
             cmd = New SqlClient.SqlCommand(StrSql, MyConnection)
             Try
                 cmd.ExecuteNonQuery()
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem updaing data file - notify administrator")
                 End
             End Try
-            ' Setting Text on a CheckBox changes its caption, not its Checked state. Unchecking
+            ' Only text boxes are emptied here: a CheckBox's Text is its caption. Unchecking
             ' happens further down.
             For Each t In Me.Controls
-                If TypeOf t Is TextBox Or TypeOf t Is Windows.Forms.CheckBox Then t.Text = "" Else Continue For
+                If TypeOf t Is TextBox Then t.Text = "" Else Continue For
             Next
             ' The list is rebuilt so a renamed parish shows in its new sorted place, and the next
             ' selection parses the current values.
@@ -495,7 +509,7 @@ Public Class Edit_A_Parish
                     Church_Name = dr.Item("Parish_Name")
                     ListBox1.Items.Add(dr.Item("Parish_Name") & ", " & dr.Item("City") & ", " & dr.Item("State"))
                 Loop
-            Catch ioEx As System.IO.IOException
+            Catch ex As SqlClient.SqlException
                 Me.Cursor = Cursors.Default
                 MsgBox("Problem reading data file - notify administrator")
                 End

@@ -48,7 +48,7 @@ Public Class Event_Selector
                 Events_Master(X + 1) = dr("Event_Name")
                 X = X + 1
             Loop
-        Catch ex As IOException
+        Catch ex As SqlException
             Me.Cursor = Cursors.Default
             MsgBox("Problem reading data file - notify administrator")
             End
@@ -92,7 +92,7 @@ Public Class Event_Selector
 
                 Loop
             End If
-        Catch ex As IOException
+        Catch ex As SqlException
             Me.Cursor = Cursors.Default
             MsgBox("Problem reading data file - notify administrator")
             End
@@ -141,58 +141,64 @@ Public Class Event_Selector
             Conn_String = "Data Source=sqlserver.example;Initial Catalog=quabeTro;User ID=<db-user>;Password=<db-password>"
             MyConnection.ConnectionString = Conn_String
             MyConnection.Open()
+            ' The deletes and inserts are one transaction: a failure part way keeps the old rows, and
+            ' Finally closes the connection, so the next save can open it again.
+            Dim Save_Transaction As SqlTransaction = MyConnection.BeginTransaction()
+            Try
+                ' Both tables are cleared for this service. The default values re-inserted below come
+                ' from the arrays read at load, not from the database.
+                StrSql = "DELETE From Default_Listing Where Church_Setting_ID = @Church_Setting_ID;"
+                cmd = New SqlCommand(StrSql, MyConnection, Save_Transaction)
+                cmd.Parameters.AddWithValue("@Church_Setting_ID", Main_Menu.Selected_Liturgy_Number)
+                cmd.ExecuteNonQuery()
+                StrSql = "DELETE From Song_List Where Church_Setting_ID = @Church_Setting_ID;"
+                cmd = New SqlCommand(StrSql, MyConnection, Save_Transaction)
+                cmd.Parameters.AddWithValue("@Church_Setting_ID", Main_Menu.Selected_Liturgy_Number)
+                cmd.ExecuteNonQuery()
 
-            ' Both tables are cleared for this service. The default values re-inserted below come
-            ' from the arrays read at load, not from the database.
-            StrSql = "DELETE From Default_Listing Where Church_Setting_ID = @Church_Setting_ID;"
-            cmd = New SqlCommand(StrSql, MyConnection)
-            cmd.Parameters.AddWithValue("@Church_Setting_ID", Main_Menu.Selected_Liturgy_Number)
-            cmd.ExecuteNonQuery()
-            StrSql = "DELETE From Song_List Where Church_Setting_ID = @Church_Setting_ID;"
-            cmd = New SqlCommand(StrSql, MyConnection)
-            cmd.Parameters.AddWithValue("@Church_Setting_ID", Main_Menu.Selected_Liturgy_Number)
-            cmd.ExecuteNonQuery()
+                For X = 1 To Total_Events
+                    If Events_Selected(X) = True Then
+                        Try
 
-            For X = 1 To Total_Events
-                If Events_Selected(X) = True Then
-                    Try
+                            ' In VB an unset String compares equal to "", so events with no stored
+                            ' song take the short insert.
+                            If Not Default_Song(X) = "" Then
 
-                        ' In VB an unset String compares equal to "", so events with no stored
-                        ' song take the short insert.
-                        If Not Default_Song(X) = "" Then
+                                StrSql = "INSERT INTO Default_Listing (Church_Setting_ID, Event, Default_Song, Default_Setting, Default_Length, Default_Transposition, Default_Speed, Default_File_Name ) "
+                                StrSql = StrSql & "Values(@Church_Setting_ID, @Event, @Default_Song, @Default_Setting, @Default_Length, @Default_Transposition, @Default_Speed, @Default_File_Name);"
+                                cmd = New SqlCommand(StrSql, MyConnection, Save_Transaction)
+                                cmd.Parameters.AddWithValue("@Church_Setting_ID", Main_Menu.Selected_Liturgy_Number)
+                                cmd.Parameters.AddWithValue("@Event", Events_Master(X))
+                                cmd.Parameters.AddWithValue("@Default_Song", Default_Song(X))
+                                cmd.Parameters.AddWithValue("@Default_Setting", Default_Setting(X))
+                                cmd.Parameters.AddWithValue("@Default_Length", Default_length(X))
+                                cmd.Parameters.AddWithValue("@Default_Transposition", Default_Transposition(X))
+                                cmd.Parameters.AddWithValue("@Default_Speed", Default_Speed(X))
+                                cmd.Parameters.AddWithValue("@Default_File_Name", Default_File_Name(X))
 
-                            StrSql = "INSERT INTO Default_Listing (Church_Setting_ID, Event, Default_Song, Default_Setting, Default_Length, Default_Transposition, Default_Speed, Default_File_Name ) "
-                            StrSql = StrSql & "Values(@Church_Setting_ID, @Event, @Default_Song, @Default_Setting, @Default_Length, @Default_Transposition, @Default_Speed, @Default_File_Name);"
-                            cmd = New SqlCommand(StrSql, MyConnection)
-                            cmd.Parameters.AddWithValue("@Church_Setting_ID", Main_Menu.Selected_Liturgy_Number)
-                            cmd.Parameters.AddWithValue("@Event", Events_Master(X))
-                            cmd.Parameters.AddWithValue("@Default_Song", Default_Song(X))
-                            cmd.Parameters.AddWithValue("@Default_Setting", Default_Setting(X))
-                            cmd.Parameters.AddWithValue("@Default_Length", Default_length(X))
-                            cmd.Parameters.AddWithValue("@Default_Transposition", Default_Transposition(X))
-                            cmd.Parameters.AddWithValue("@Default_Speed", Default_Speed(X))
-                            cmd.Parameters.AddWithValue("@Default_File_Name", Default_File_Name(X))
+                            Else
 
-                        Else
-
-                            ' The chosen state is kept only by the existence of a Default_Listing
-                            ' row, because the load query inner-joins on it. This row records a
-                            ' chosen event that has no song.
-                            StrSql = "INSERT INTO Default_Listing (Church_Setting_ID, Event ) "
-                            StrSql = StrSql & "Values(@Church_Setting_ID, @Event);"
-                            cmd = New SqlCommand(StrSql, MyConnection)
-                            cmd.Parameters.AddWithValue("@Church_Setting_ID", Main_Menu.Selected_Liturgy_Number)
-                            cmd.Parameters.AddWithValue("@Event", Events_Master(X))
-                        End If
-                        cmd.ExecuteNonQuery()
-                    Catch ex As IOException
-                        Me.Cursor = Cursors.Default
-                        MsgBox("Problem reading data file - notify administrator")
-                        End
-                    End Try
-                End If
-            Next
-            MyConnection.Close()
+                                ' The chosen state is kept only by the existence of a Default_Listing
+                                ' row, because the load query inner-joins on it. This row records a
+                                ' chosen event that has no song.
+                                StrSql = "INSERT INTO Default_Listing (Church_Setting_ID, Event ) "
+                                StrSql = StrSql & "Values(@Church_Setting_ID, @Event);"
+                                cmd = New SqlCommand(StrSql, MyConnection, Save_Transaction)
+                                cmd.Parameters.AddWithValue("@Church_Setting_ID", Main_Menu.Selected_Liturgy_Number)
+                                cmd.Parameters.AddWithValue("@Event", Events_Master(X))
+                            End If
+                            cmd.ExecuteNonQuery()
+                        Catch ex As SqlException
+                            Me.Cursor = Cursors.Default
+                            MsgBox("Problem reading data file - notify administrator")
+                            End
+                        End Try
+                    End If
+                Next
+                Save_Transaction.Commit()
+            Finally
+                MyConnection.Close()
+            End Try
             MsgBox("Update Completed")
             If Login.Master_Status = True Then
                 Master_Menu.Show()

@@ -31,6 +31,22 @@ Public Class EventSelectorTests
     End Sub
 
     <Fact>
+    Public Sub A_save_that_fails_part_way_keeps_the_old_rows_and_the_next_save_goes_through()
+        Dim H As New Harness(Rows.Parishes & Rows.Events & "CREATE TRIGGER Keep BEFORE DELETE ON Song_List BEGIN SELECT RAISE(ABORT, 'Song_List is locked'); END;")
+        H.Answers.Enqueue(DialogResult.Yes)
+        H.Answers.Enqueue(DialogResult.Yes)
+        H.Run(Sub()
+                  Dim Selector = Open_Event_Selector("101", "p")
+                  Assert.ThrowsAny(Of Exception)(Sub() Selector.btnSave_and_Close.PerformClick())
+                  Assert.Equal({"3"}, H.Query("SELECT COUNT(*) FROM Default_Listing WHERE Church_Setting_ID = 1"))
+                  H.Execute("DROP TRIGGER Keep;")
+                  Selector.btnSave_and_Close.PerformClick()
+              End Sub)
+        Assert.Equal("Update Completed", H.Shown.Last())
+        Assert.Equal({"3", "0"}, {H.Query("SELECT COUNT(*) FROM Default_Listing WHERE Church_Setting_ID = 1")(0), H.Query("SELECT COUNT(*) FROM Song_List WHERE Church_Setting_ID = 1")(0)})
+    End Sub
+
+    <Fact>
     Public Sub More_than_25_events_and_a_demo_member_are_refused_and_nothing_is_written()
         Dim Many = "WITH RECURSIVE n(i) AS (SELECT 1 UNION ALL SELECT i + 1 FROM n WHERE i < 26) INSERT INTO Event_Master SELECT i, 'E' || i, 1, 1, 1, 1, 1 FROM n;" &
                    "WITH RECURSIVE n(i) AS (SELECT 1 UNION ALL SELECT i + 1 FROM n WHERE i < 26) INSERT INTO Default_Listing (Church_Setting_ID, Event) SELECT 1, 'E' || i FROM n;"

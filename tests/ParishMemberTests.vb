@@ -37,6 +37,23 @@ Public Class ParishMemberTests
     End Sub
 
     <Fact>
+    Public Sub Edit_A_Parish_loads_a_twelfth_denomination_and_a_parish_with_a_comma_in_its_name()
+        Dim H As New Harness(Rows.Parishes &
+            "INSERT INTO Denomination (Denom_No, Denom_Name) VALUES (5, 'D5'), (6, 'D6'), (7, 'D7'), (8, 'D8'), (9, 'D9'), (10, 'D10'), (11, 'Orthodox');" &
+            "INSERT INTO Parish_Master (Parish_ID, Parish_Name, Denomination, City, State, Active) VALUES (3, 'St Peter, Apostle', 11, 'Dover', 'DE', 1);")
+        H.Run(Sub()
+                  Open_Admin_As_Master().Button2.PerformClick()
+                  Dim Parish = MyProject.Forms.Edit_A_Parish
+                  Parish.ListBox1.SelectedIndex = 1
+                  Parish.ListBox1.SelectedIndex = 2
+                  Assert.Equal({"St Peter, Apostle", "Orthodox"}, {Parish.TextBox1.Text, Parish.ComboBox1.Text})
+                  Parish.TextBox2.Text = "1 Main St"
+                  Parish.Button1.PerformClick()
+              End Sub)
+        Assert.Equal({"1|", "3|1 Main St"}, H.Query("SELECT Parish_ID, Address1 FROM Parish_Master WHERE Parish_ID IN (1, 3) ORDER BY Parish_ID"))
+    End Sub
+
+    <Fact>
     Public Sub Save_and_Continue_reloads_the_list_and_without_a_denomination_saves_the_name_only()
         Dim H As New Harness(Rows.Parishes)
         H.Run(Sub()

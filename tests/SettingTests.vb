@@ -29,6 +29,24 @@ Public Class SettingTests
     End Sub
 
     <Fact>
+    Public Sub Beside_GeniSys_rows_the_list_names_each_setting_and_a_new_one_moved_up_saves_in_its_place()
+        Dim H As New Harness(Rows.Parishes & "UPDATE Church_Setting SET Sort_Order = Sort_Order + 1 WHERE Parish_ID = 1;" &
+            "INSERT INTO Church_Setting (Church_Setting_ID, Parish_ID, Sort_Order, Church_Setting_Descrip, Instrument, English, Spanish, Active, Voice, PC_Vol, GeniSys) VALUES (6, 1, 1, 'GeniSys', 'M', 1, 0, 1, 0, 35, 1);")
+        H.Run(Sub()
+                  Dim Setting = WindowsStandInTests.Open_Add_A_Setting()
+                  Assert.Equal({"Sunday 9 Active", "Sunday 11 Active", "Misa Active", "Old Vigil Inactive"}, Items(Setting.ListBox1))
+                  Setting.TextBox1.Text = "Vigil"
+                  Setting.ComboBox1.SelectedItem = "O"
+                  Setting.ComboBox2.SelectedIndex = 1
+                  Setting.Button1.PerformClick()
+                  Setting.ListBox1.SelectedIndex = 4
+                  Setting.Button4.PerformClick()
+                  Setting.Button2.PerformClick()
+              End Sub)
+        Assert.Equal({"6|1", "1|2", "2|3", "3|4", "7|5", "4|6"}, H.Query("SELECT Church_Setting_ID, Sort_Order FROM Church_Setting WHERE Parish_ID = 1 ORDER BY Sort_Order"))
+    End Sub
+
+    <Fact>
     Public Sub Save_Setting_refuses_an_empty_name_and_an_OP_without_MIDI_interfaces()
         Dim H As New Harness(Rows.Parishes)
         H.Run(Sub()
