@@ -154,6 +154,7 @@ Class Runtime_Play_Selection
             ' Check if info file records older than 15
             If Info_Data_Items.GetUpperBound(0) <> 14 Then
                 MsgBox("Thumb drive data file is in old format.")
+                Reader.Close()
                 Me.Close()
                 Exit Sub
             End If
@@ -337,8 +338,7 @@ Class Runtime_Play_Selection
 
             Next X
 
-            ' The reader is closed only after a complete read. The early exit for a wrong field
-            ' count leaves it open.
+            ' The early exit for a wrong field count closes the reader too.
             Reader.Close()
 
         Else
@@ -421,6 +421,7 @@ Class Runtime_Play_Selection
             ' Organ_Data_Lines counts only lines actually read. A manufacturer matched by none of
             ' the three branches opens the file, reads nothing and leaves it at zero.
             Organ_Data_Lines = X
+            Reader1.Close()
 
             If Organ_Manufacturer = "Infinity" Then
                 ' Read in organ coupler data to allow translation of data as coupler pressed.
@@ -437,8 +438,8 @@ Class Runtime_Play_Selection
                     For Y = 1 To Int32.Parse(Info_Data_Items(0) + 1)
                         Infinity_Coupler(Y) = Info_Data_Items(Y - 1)
                     Next
-                    Stop
                 End If
+                Reader2.Close()
 
             End If
 
@@ -460,6 +461,7 @@ Class Runtime_Play_Selection
             C5_Patch = Info_Data_Items(5)
             C6_Patch = Info_Data_Items(6)
             C7_Patch = Info_Data_Items(7)
+            Reader3.Close()
 
         End If
 

@@ -65,6 +65,7 @@ Public Class Starting_Menu
             ' The fourth line holds the song count; the first three are read only to get past
             ' them. Text that isn't a whole number throws when converted to Integer.
             No_of_Songs = objReader.ReadLine()
+            objReader.Close()
         Else
             MsgBox("Info file does not exist")
             End
@@ -109,6 +110,7 @@ Public Class Starting_Menu
             Line2 = objReader.ReadLine()
             Line3 = objReader.ReadLine()
             No_of_Songs = objReader.ReadLine()
+            objReader.Close()
         Else
             MsgBox("Info file does not exist")
             End
@@ -126,7 +128,7 @@ Public Class Starting_Menu
     Private Sub CheckForUpdate()
         Dim appVersion As String = My.Application.Info.Version.ToString()
         
-        ' Offline starts skip the check. But once online, a failed Open ends the program.
+        ' Offline starts skip the check, and so do starts whose Open fails.
         If Not IsConnected() Then Return
 
         Dim ConString As String
@@ -145,8 +147,8 @@ Public Class Starting_Menu
             Connection.ConnectionString = ConString
             Connection.Open()
         Catch ex As Exception
-            MsgBox("Not connected to the Internet.  Connect to the internet and try again.")
-            End
+            Debug.WriteLine("Update check failed: " & ex.Message)
+            Return
         End Try
 
         query = "Select Version FROM Version;"
@@ -182,6 +184,8 @@ Public Class Starting_Menu
         Catch ex As Exception
             Debug.WriteLine("Update check failed: " & ex.Message)
         End Try
+        ' Closing the connection closes the reader too.
+        Connection.Close()
 
     End Sub
 

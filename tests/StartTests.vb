@@ -3,11 +3,18 @@ Imports QuabeTro.My
 Public Class StartTests
 
     <Fact>
-    Public Sub Start_shows_the_version_less_its_last_part_and_asks_nothing_when_current()
+    Public Sub Start_shows_the_version_less_its_last_part_and_asks_nothing_when_current_or_when_the_database_cannot_be_opened()
         Dim H As New Harness()
         H.Run(Sub()
                   MyProject.Forms.Starting_Menu.Show()
                   Assert.Equal("Ver. 1.0.0", MyProject.Forms.Starting_Menu.Label2.Text)
+              End Sub)
+        Assert.Empty(H.Shown)
+        H = New Harness()
+        IO.File.Delete(IO.Path.Combine(H.Folder, "quabetro.db"))
+        H.Run(Sub()
+                  MyProject.Forms.Starting_Menu.Show()
+                  Assert.True(MyProject.Forms.Starting_Menu.Visible)
               End Sub)
         Assert.Empty(H.Shown)
     End Sub
