@@ -519,14 +519,14 @@ Public Class Add_A_Setting
         ' P and PM store a piano only, each with an empty interface.
         If ComboBox1.Text = "OP" Then
             New_Organ_Number = Config_Organ_Number(Y)
-            New_Organ_Volume_Adjust = TextBox2.Text.ToString
-            New_Organ_USB_Port = ComboBox7.Text.ToString
+            New_Organ_Volume_Adjust = TextBox2.Text
+            New_Organ_USB_Port = ComboBox7.Text
             New_Piano_Number = Config_Piano_Number(Z)
-            New_Piano_USB_Port = ComboBox8.Text.ToString
+            New_Piano_USB_Port = ComboBox8.Text
         End If
         If ComboBox1.Text = "O" Or ComboBox1.Text = "OM" Then
             New_Organ_Number = Config_Organ_Number(Y)
-            New_Organ_Volume_Adjust = TextBox2.Text.ToString
+            New_Organ_Volume_Adjust = TextBox2.Text
             New_Organ_USB_Port = ""
             New_Piano_Number = -1
             New_Piano_USB_Port = ""
@@ -708,11 +708,11 @@ Public Class Add_A_Setting
             Return False
         End If
 
-        If Strings.Left(ComboBox1.SelectedItem.ToString, 1) = "O" And TextBox2.Text.ToString = "" Then
+        If Strings.Left(ComboBox1.SelectedItem.ToString, 1) = "O" And TextBox2.Text = "" Then
             MsgBox("Select organ adjustment volume (100 Is Default)")
             Return False
         End If
-        If ComboBox1.SelectedItem.ToString = "OP" And ComboBox7.Text.ToString = "" Then
+        If ComboBox1.SelectedItem.ToString = "OP" And ComboBox7.Text = "" Then
             MsgBox("Select Organ MIDI Interface")
             Return False
         End If
@@ -722,7 +722,7 @@ Public Class Add_A_Setting
             Return False
         End If
 
-        If ComboBox1.SelectedItem.ToString = "OP" And ComboBox8.Text.ToString = "" Then
+        If ComboBox1.SelectedItem.ToString = "OP" And ComboBox8.Text = "" Then
             MsgBox("Select Piano MIDI Interface")
             Return False
         End If

@@ -133,7 +133,7 @@ Class Runtime_Play_Selection
         ' fails.
         No_Sleep()
 
-        PictureBox1.ImageLocation() = Driveletter & "Picture.jpg"
+        PictureBox1.ImageLocation = Driveletter & "Picture.jpg"
 
         ' The file layout is: parish name, service name, a line of 15 settings, the song count,
         ' then one line per song.
@@ -165,21 +165,21 @@ Class Runtime_Play_Selection
             Instrument = Instrument.Trim
             Transpose = Info_Data_Items(1)
             Organ_Volume_Adjustment = Info_Data_Items(2)
-            Organ_Number = (Info_Data_Items(3))
-            Organ_Manufacturer = (Info_Data_Items(4))
-            Organ_USB_Interface = (Info_Data_Items(5))
-            Crescendo_NPRN_1 = (Info_Data_Items(6))
-            Crescendo_NPRN_2_On = (Info_Data_Items(7))
-            Crescendo_NPRN_2_Off = (Info_Data_Items(8))
+            Organ_Number = Info_Data_Items(3)
+            Organ_Manufacturer = Info_Data_Items(4)
+            Organ_USB_Interface = Info_Data_Items(5)
+            Crescendo_NPRN_1 = Info_Data_Items(6)
+            Crescendo_NPRN_2_On = Info_Data_Items(7)
+            Crescendo_NPRN_2_Off = Info_Data_Items(8)
             ' Swell, Great and Pedal are kept as text one less than the file value: a field of 3
             ' is stored as "2".
-            Swell = (Info_Data_Items(9) - 1)
-            Great = (Info_Data_Items(10) - 1)
-            Pedal = (Info_Data_Items(11) - 1)
-            Piano_Number = (Info_Data_Items(12))
-            Piano_USB_Interface = (Info_Data_Items(13))
+            Swell = Info_Data_Items(9) - 1
+            Great = Info_Data_Items(10) - 1
+            Pedal = Info_Data_Items(11) - 1
+            Piano_Number = Info_Data_Items(12)
+            Piano_USB_Interface = Info_Data_Items(13)
             PC_Volume = Info_Data_Items(14)
-            PC_Vol.Text = PC_Volume.ToString()
+            PC_Vol.Text = PC_Volume
 
             ' "M" hides both check boxes. The spinners and their labels stay hidden, as set in the
             ' designer.
@@ -271,9 +271,9 @@ Class Runtime_Play_Selection
                 ' at index 1.
                 Song_Data = Reader.ReadLine
                 Info_Data_Items = Split(Song_Data, ",")
-                Song_List(X) = Info_Data_Items(0).ToString
-                Song_Title(X) = Info_Data_Items(1).ToString
-                Song_Filename(X) = Info_Data_Items(2).ToString
+                Song_List(X) = Info_Data_Items(0)
+                Song_Title(X) = Info_Data_Items(1)
+                Song_Filename(X) = Info_Data_Items(2)
                 Song_Transpose(X) = Info_Data_Items(3)
                 Song_Speed(X) = Info_Data_Items(4)
                 Song_Organ_Piano(X) = Info_Data_Items(5)
