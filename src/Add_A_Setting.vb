@@ -1186,16 +1186,16 @@ Public Class Add_A_Setting
     Private Sub ComboBox4_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox4.SelectedIndexChanged
         ' These two sources hide the PC volume box and select the first instrument. The hidden box
         ' keeps its text, and Button1 still validates it.
-        IF ComboBox4.Text = "MP3" or ComboBoX4.Text = "Andrd/iPhn" THEN
+        If ComboBox4.Text = "MP3" Or ComboBox4.Text = "Andrd/iPhn" Then
             ComboBox1.SelectedIndex = 0
-            Label21.Visible = false
-            Label22.Visible = false
-            PC_Volume.Visible = false
+            Label21.Visible = False
+            Label22.Visible = False
+            PC_Volume.Visible = False
         Else
-            Label21.Visible = true
-            Label22.Visible = true
-            PC_Volume.visible = true
-        End If 
+            Label21.Visible = True
+            Label22.Visible = True
+            PC_Volume.Visible = True
+        End If
     End Sub
 
     Public Const MAXSYX As Integer = 61000

@@ -63,7 +63,7 @@ Public Class Admin_Menu
     ''' Each screen button hides this menu rather than closing it, so the form stays alive.
     ''' </summary>
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
-        Add_A_member.Show()
+        Add_A_Member.Show()
         Me.Hide()
     End Sub
 
