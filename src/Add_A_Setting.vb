@@ -113,7 +113,7 @@ Public Class Add_A_Setting
         Dim wMid As UShort
         Dim wPid As UShort
         Dim vDriverVersion As UInteger
-        <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.ByValTStr, sizeconst:=32)> Public szPname As String
+        <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.ByValTStr, SizeConst:=MAXPNAMELEN)> Public szPname As String
         Dim wTechnology As UShort
         Dim wVoices As UShort
         Dim wNotes As UShort
