@@ -21,7 +21,7 @@ Public Class Practice_Main_Menu
     Dim StrSql As String
     Dim dr As SqlDataReader
 
-    Private Sub Main_Menu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Practice_Main_Menu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Dim Version As String = My.Application.Info.Version.ToString
         Label1.Text = "QuabeTro Practice  Ver. " + Microsoft.VisualBasic.Left(Version, Microsoft.VisualBasic.Len(Version) - 2)
