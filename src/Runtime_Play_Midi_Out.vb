@@ -80,7 +80,7 @@ Public Class Runtime_Play_Midi_Out
             Dim Patches = {Runtime_Play_Selection.C0_Patch, Runtime_Play_Selection.C1_Patch, Runtime_Play_Selection.C2_Patch, Runtime_Play_Selection.C3_Patch,
                            Runtime_Play_Selection.C4_Patch, Runtime_Play_Selection.C5_Patch, Runtime_Play_Selection.C6_Patch, Runtime_Play_Selection.C7_Patch}
             For Channel = 0 To 7
-                Messages.Add(&HC0 Or Channel Or (Patches(Channel) << 8))
+                Messages.Add(MidiCommandCode.PatchChange Or Channel Or (Patches(Channel) << 8))
                 Times.Add(0)
             Next
         End If
