@@ -27,7 +27,6 @@ Public Class Event_Selector
     Dim cmd As SqlCommand
 
     Private Sub Event_Selector_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim Dialog_Result As String = ""
         Label2.Text = Main_Menu.Parish_Name
         Event_Name.Text = Main_Menu.Selected_Liturgy_Name
         Conn_String = "Data Source=sqlserver.example;Initial Catalog=quabetro;User ID=<db-user>;Password=<db-password>"
@@ -112,7 +111,6 @@ Public Class Event_Selector
 
     Private Sub BtnSave_and_Close_Click(sender As Object, e As EventArgs) Handles btnSave_and_Close.Click
         Dim Dialog_Result As DialogResult
-        Dim SaveSelection As String
         If Login.Demo = True Then
             MsgBox("Cannot access in demo mode")
             Exit Sub
